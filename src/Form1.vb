@@ -50,7 +50,7 @@ Partial Public Class Form1
     ''' </summary>
     Dim page As Integer
     Dim doctype As Integer 'Тип заявки. 1 - новая, 2 - изменение, 3 - отзыв
-    Dim Persons As List(Of Person)
+    Dim Persons As New List(Of Person)
     Dim PersonDocumentCode() As String 'Классификационный код документов удостоверяющих личности
     Dim DocRecipientTrue As Boolean ' True, если для одного из лиц из списка Persons выбрано получение документа
 
