@@ -11,12 +11,10 @@ Imports System.Threading
 Friend Module Ui
     Public Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Private ReadOnly seen As New HashSet(Of Form)
+    Private ReadOnly waiting As New HashSet(Of Form)
 
-    ''' <summary>Queues the answer to the next dialog: fill its fields and set its DialogResult.</summary>
-    Sub Answer(fill As Action(Of Form))
-        answers.Enqueue(fill)
-    End Sub
-
+    ''' <summary>Queues the answer to the next dialog: fills its fields and sets its DialogResult.</summary>
     Sub Answer(Of T As Form)(fill As Action(Of T), Optional result As DialogResult = DialogResult.OK)
         answers.Enqueue(Sub(f)
                             fill(DirectCast(f, T))
@@ -27,7 +25,8 @@ Friend Module Ui
     ''' <summary>Answers the next file dialog with OK: it returns the FileName set before.</summary>
     Sub AnswerFile(dialog As FileDialog, path As String)
         dialog.FileName = path
-        Answer(Sub(f) f.DialogResult = DialogResult.OK)
+        Answer(Of Form)(Sub(f)
+                        End Sub)
     End Sub
 
     ''' <summary>Runs the steps against a shown Form1; fails on an unexpected error message.</summary>
@@ -37,6 +36,8 @@ Friend Module Ui
             Sub()
                 Messages.Clear()
                 answers.Clear()
+                seen.Clear()
+                waiting.Clear()
                 AddHandler Application.Idle, AddressOf OnIdle
                 Try
                     Using form As New XMLforOMS.Form1
@@ -57,9 +58,19 @@ Friend Module Ui
         Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Ошибка. "))
     End Sub
 
+    ''' <summary>
+    ''' Mono keeps a dialog's DialogResult from its last showing, so a showing is told by the form
+    ''' becoming visible, and each showing is answered once.
+    ''' </summary>
     Private Sub OnIdle(sender As Object, e As EventArgs)
         Dim modal = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-        If modal Is Nothing OrElse modal.DialogResult <> DialogResult.None Then Return
+        If modal Is Nothing Then Return
+        If seen.Add(modal) Then
+            waiting.Add(modal)
+            AddHandler modal.VisibleChanged, Sub(f, a) If DirectCast(f, Form).Visible Then waiting.Add(DirectCast(f, Form))
+        End If
+        If Not waiting.Remove(modal) Then Return
+        modal.DialogResult = DialogResult.None
         If modal.GetType().Name = "MessageBoxForm" Then
             Dim text = modal.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Messages.Add(CStr(text.GetValue(modal)))
