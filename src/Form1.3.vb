@@ -109,7 +109,7 @@ Partial Public Class Form1
                         x.INN = Dialog2.TextBox11.Text
                         x.Address = Dialog2.TextBox4.Text
                         x.PrivatePersonDocumentCode = Dialog2.ComboBox3.SelectedIndex
-                        x.PrivatePersonDocumentName = Dialog2.ComboBox3.SelectedValue
+                        x.PrivatePersonDocumentName = CStr(Dialog2.ComboBox3.SelectedItem)
                         x.PrivatePersonDocumentSeriesNumber = Dialog2.TextBox12.Text
                         x.PrivatePersonDocumentIssueDate = Dialog2.DateTimePicker2.Value.ToString("dd.MM.yyy")
                         x.PrivatePersonDocumentIssuer = Dialog2.TextBox13.Text

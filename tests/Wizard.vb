@@ -40,9 +40,9 @@ Friend Module Wizard
         form.Button1.PerformClick()
     End Sub
 
-    ''' <summary>From page 1 of a report chosen in the menu, fills the pages before the given one.</summary>
-    Sub GoToPage(form As Form1, page As Integer)
-        For current = 1 To page - 1
+    ''' <summary>From a page of a report chosen in the menu, fills the pages before the given one.</summary>
+    Sub GoToPage(form As Form1, page As Integer, Optional from As Integer = 1)
+        For current = from To page - 1
             Select Case current
                 Case 1
                     form.DateTimePicker1.Value = New Date(2026, 3, 25)
