@@ -1208,4 +1208,42 @@ Partial Public Class Form1
 
 #End Region
 
+    ''' <summary>
+    ''' Reads a receipt of the registry: it is checked against the schema above first, and only a
+    ''' receipt without errors has its status shown.
+    ''' </summary>
+    Private Sub LoadReceiptToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LoadReceiptToolStripMenuItem.Click
+        Try
+            If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Or OpenFileDialog1.FileName = "" Then
+                Exit Sub
+            End If
+
+            path = OpenFileDialog1.FileName
+            CheckXML()
+            If errors Then
+                Exit Sub
+            End If
+
+            'Чтение квитанции
+            Dim receipt As XPathNavigator = New XPathDocument(path).CreateNavigator()
+            Dim ns As New XmlNamespaceManager(receipt.NameTable)
+            ns.AddNamespace("r", "http://dev.triasoft.com/schemas/eis/eregistry/nact/2.0")
+            Dim text As String = "Квитанция на сведения № " & receipt.SelectSingleNode("/r:Receipt/r:SourceDocData/r:DocRegnum", ns).Value & _
+                                 " от " & receipt.SelectSingleNode("/r:Receipt/r:SourceDocData/r:DocDate", ns).Value & vbCrLf & vbCrLf
+            Dim success As XPathNavigator = receipt.SelectSingleNode("/r:Receipt/r:Status/r:Success", ns)
+            If success IsNot Nothing Then
+                text &= "Сведения зарегистрированы." & vbCrLf & _
+                        "Регистрационный номер ЕИС: " & success.SelectSingleNode("r:EISDocRegnum", ns).Value & vbCrLf & _
+                        "Время регистрации: " & success.SelectSingleNode("r:EISDocRegtime", ns).Value
+            Else
+                text &= "Сведения не приняты." & vbCrLf & _
+                        "Причина: " & receipt.SelectSingleNode("/r:Receipt/r:Status/r:Error/r:Reason", ns).Value
+            End If
+            MsgBox(text)
+        Catch ex As Exception
+            MsgBox("Ошибка. " + ex.Message)
+            Application.Exit()
+        End Try
+    End Sub
+
 End Class

@@ -18,15 +18,20 @@ Friend Module Ui
     Sub Answer(Of T As Form)(fill As Action(Of T), Optional result As DialogResult = DialogResult.OK)
         answers.Enqueue(Sub(f)
                             fill(DirectCast(f, T))
-                            f.DialogResult = result
+                            If result <> DialogResult.None Then f.DialogResult = result
                         End Sub)
     End Sub
 
-    ''' <summary>Answers the next file dialog with OK: it returns the FileName set before.</summary>
+    ''' <summary>
+    ''' Answers the next file dialog as a person does: types the path into its file name box and
+    ''' presses its Open or Save button.
+    ''' </summary>
     Sub AnswerFile(dialog As FileDialog, path As String)
-        dialog.FileName = path
         Answer(Of Form)(Sub(f)
-                        End Sub)
+                            Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+                            DirectCast(field("fileNameComboBox"), ComboBox).Text = path
+                            DirectCast(field("openSaveButton"), Button).PerformClick()
+                        End Sub, DialogResult.None)
     End Sub
 
     ''' <summary>Runs the steps against a shown Form1; fails on an unexpected error message.</summary>

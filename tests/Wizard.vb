@@ -71,7 +71,7 @@ Friend Module Wizard
 
     ''' <summary>Presses Создать, saves through the save dialog and reads the file back.</summary>
     Function Create(form As Form1) As XElement
-        Dim path = System.IO.Path.GetTempFileName()
+        Dim path = System.IO.Path.Combine(System.IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
         Ui.AnswerFile(form.SaveFileDialog1, path)
         form.Button5.PerformClick()
         Assert.Contains("Создание XML-файла завершено", Ui.Messages)
