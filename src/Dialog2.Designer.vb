@@ -57,7 +57,7 @@ Partial Class Dialog2
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(230, 12)
+        Me.ComboBox1.Location = New System.Drawing.Point(260, 12)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(300, 20)
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -72,7 +72,7 @@ Partial Class Dialog2
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(230, 42)
+        Me.TextBox1.Location = New System.Drawing.Point(260, 42)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(300, 20)
         '
@@ -100,7 +100,7 @@ Partial Class Dialog2
         Me.Panel1.Controls.Add(Me.MaskedTextBox1)
         Me.Panel1.Location = New System.Drawing.Point(0, 70)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(560, 310)
+        Me.Panel1.Size = New System.Drawing.Size(590, 310)
         '
         'Label3
         '
@@ -111,7 +111,7 @@ Partial Class Dialog2
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(230, 5)
+        Me.TextBox2.Location = New System.Drawing.Point(260, 5)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(300, 20)
         '
@@ -124,7 +124,7 @@ Partial Class Dialog2
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(230, 35)
+        Me.TextBox3.Location = New System.Drawing.Point(260, 35)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(300, 20)
         '
@@ -137,7 +137,7 @@ Partial Class Dialog2
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(230, 65)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(260, 65)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Short
@@ -151,7 +151,7 @@ Partial Class Dialog2
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(230, 95)
+        Me.TextBox4.Location = New System.Drawing.Point(260, 95)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(300, 20)
         '
@@ -164,7 +164,7 @@ Partial Class Dialog2
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(230, 125)
+        Me.ComboBox3.Location = New System.Drawing.Point(260, 125)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(300, 20)
         Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -206,7 +206,7 @@ Partial Class Dialog2
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(230, 155)
+        Me.TextBox12.Location = New System.Drawing.Point(260, 155)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(200, 20)
         '
@@ -219,7 +219,7 @@ Partial Class Dialog2
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(230, 185)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(260, 185)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Short
@@ -233,7 +233,7 @@ Partial Class Dialog2
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(230, 215)
+        Me.TextBox13.Location = New System.Drawing.Point(260, 215)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(300, 20)
         '
@@ -246,7 +246,7 @@ Partial Class Dialog2
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(230, 245)
+        Me.TextBox11.Location = New System.Drawing.Point(260, 245)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(200, 20)
         '
@@ -259,7 +259,7 @@ Partial Class Dialog2
         '
         'MaskedTextBox1
         '
-        Me.MaskedTextBox1.Location = New System.Drawing.Point(230, 275)
+        Me.MaskedTextBox1.Location = New System.Drawing.Point(260, 275)
         Me.MaskedTextBox1.Name = "MaskedTextBox1"
         Me.MaskedTextBox1.Size = New System.Drawing.Size(200, 20)
         Me.MaskedTextBox1.Mask = "000-000-000 00"
@@ -276,7 +276,7 @@ Partial Class Dialog2
         Me.Panel2.Controls.Add(Me.TextBox8)
         Me.Panel2.Location = New System.Drawing.Point(0, 70)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(560, 310)
+        Me.Panel2.Size = New System.Drawing.Size(590, 310)
         Me.Panel2.Visible = False
         '
         'Label14
@@ -288,7 +288,7 @@ Partial Class Dialog2
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(230, 5)
+        Me.TextBox5.Location = New System.Drawing.Point(260, 5)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(300, 20)
         '
@@ -301,7 +301,7 @@ Partial Class Dialog2
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(230, 35)
+        Me.TextBox6.Location = New System.Drawing.Point(260, 35)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(300, 20)
         '
@@ -314,7 +314,7 @@ Partial Class Dialog2
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(230, 65)
+        Me.TextBox7.Location = New System.Drawing.Point(260, 65)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(300, 20)
         '
@@ -327,7 +327,7 @@ Partial Class Dialog2
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(230, 95)
+        Me.TextBox8.Location = New System.Drawing.Point(260, 95)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(300, 20)
         '
@@ -340,7 +340,7 @@ Partial Class Dialog2
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(230, 390)
+        Me.TextBox9.Location = New System.Drawing.Point(260, 390)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(300, 20)
         '
@@ -353,7 +353,7 @@ Partial Class Dialog2
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(230, 420)
+        Me.ComboBox2.Location = New System.Drawing.Point(260, 420)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(80, 20)
         Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -362,7 +362,7 @@ Partial Class Dialog2
         'OK_Button
         '
         Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.OK_Button.Location = New System.Drawing.Point(360, 460)
+        Me.OK_Button.Location = New System.Drawing.Point(390, 460)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(80, 26)
         Me.OK_Button.Text = "ОК"
@@ -370,7 +370,7 @@ Partial Class Dialog2
         'Cancel_Button
         '
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Cancel_Button.Location = New System.Drawing.Point(450, 460)
+        Me.Cancel_Button.Location = New System.Drawing.Point(480, 460)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(80, 26)
         Me.Cancel_Button.Text = "Отмена"
@@ -379,7 +379,7 @@ Partial Class Dialog2
         '
         Me.AcceptButton = Me.OK_Button
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(560, 500)
+        Me.ClientSize = New System.Drawing.Size(590, 500)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label2)

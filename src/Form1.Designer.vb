@@ -656,7 +656,7 @@ Partial Class Form1
         '
         Me.Column7.HeaderText = "Кем удостоверено"
         Me.Column7.Name = "Column7"
-        Me.Column7.Width = 280
+        Me.Column7.Width = 260
         '
         'Column8
         '
