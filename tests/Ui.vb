@@ -27,6 +27,7 @@ Friend Module Ui
     ''' presses its Open or Save button.
     ''' </summary>
     Sub AnswerFile(dialog As FileDialog, path As String)
+        dialog.InitialDirectory = IO.Path.GetDirectoryName(path)
         Answer(Of Form)(Sub(f)
                             Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
                             DirectCast(field("fileNameComboBox"), ComboBox).Text = path
