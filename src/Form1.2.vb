@@ -19,6 +19,7 @@ Partial Public Class Form1
     Private Sub CreateXML()
         Try
 
+            SaveFileDialog1.FileName = ""
             SaveFileDialog1.ShowDialog()
             ' An empty file name means nothing is written and the form keeps its contents.
             If SaveFileDialog1.FileName = "" Then
@@ -564,6 +565,7 @@ Partial Public Class Form1
             Dialog2.TextBox7.Text = ""
             Dialog2.TextBox8.Text = ""
             Dialog2.TextBox9.Text = ""
+            Dialog2.MaskedTextBox1.Text = ""
             Dialog2.TextBox11.Text = ""
             Dialog2.TextBox12.Text = ""
             Dialog2.TextBox13.Text = ""

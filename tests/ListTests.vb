@@ -61,6 +61,24 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Sub NewPersonDoesNotKeepThePreviousSnils()
+        Ui.Run(Sub(form)
+                   form.NewToolStripMenuItem.PerformClick()
+                   Wizard.GoToPage(form, 2)
+                   Wizard.AddPerson(form, AddressOf Wizard.PrivatePerson)
+                   Wizard.AddPerson(form, Sub(d)
+                                              Dim snils = d.MaskedTextBox1.Text
+                                              Wizard.PrivatePerson(d)
+                                              d.MaskedTextBox1.Text = snils
+                                          End Sub)
+                   form.Button5.PerformClick()
+                   Wizard.GoToPage(form, 6, 3)
+                   Dim snilses = Wizard.Create(form).Descendants(Ns + "PrivatePersonDetails").Select(Function(p) p.Element(Ns + "SNILS")?.Value)
+                   Assert.Equal({"12345678901", Nothing}, snilses)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub BlanksAreAddedEditedAndDeleted()
         Ui.Run(Sub(form)
                    form.NewToolStripMenuItem.PerformClick()

@@ -58,6 +58,25 @@ Public Class WizardTests
     End Sub
 
     <Fact>
+    Sub CancelInTheSaveDialogLeavesTheLastFileAndTheForm()
+        Ui.Run(Sub(form)
+                   form.DeleteToolStripMenuItem.PerformClick()
+                   form.TextBox16.Text = "EIS-A-111"
+                   Wizard.Create(form)
+                   Dim path = form.SaveFileDialog1.FileName
+                   form.DeleteToolStripMenuItem.PerformClick()
+                   form.TextBox16.Text = "EIS-B-222"
+                   Ui.Answer(Of Form)(Sub(f)
+                                      End Sub, DialogResult.Cancel)
+                   form.Button5.PerformClick()
+                   Assert.Equal("EIS-A-111", XDocument.Load(path).Root.Element(Ns + "Delete").Value)
+                   Assert.Single(Ui.Messages, "Создание XML-файла завершено")
+                   Assert.True(form.TextBox16.Visible)
+                   Assert.Equal("EIS-B-222", form.TextBox16.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub OfficialDetailsComeBackOnTheNextReport()
         Ui.Run(Sub(form)
                    form.NewToolStripMenuItem.PerformClick()
