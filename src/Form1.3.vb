@@ -427,7 +427,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Function MoneyType(ByVal str As String) As Boolean
         MoneyType = False
-        If IsNumeric(str) Then
+        If IsNumeric(str) AndAlso CDbl(str) >= 0 Then
             ' Only the exact text "0" is rejected; "0,00" or "00" still pass.
             If Not str = "0" Then
                 ' IsNumeric follows the current culture, so a comma is read as the decimal

@@ -59,6 +59,7 @@ Public Class RuleTests
     <InlineData("1234567890123,45", True)>
     <InlineData("123456789012345", True)>
     <InlineData("0", False)>
+    <InlineData("-5", False)>
     <InlineData("12,345", False)>
     <InlineData("1234567890123456", False)>
     <InlineData("12345678901234,56", False)>
