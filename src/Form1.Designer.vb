@@ -2,7 +2,7 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
 
-    ' Поля Panel1…Panel7, TextBox1…TextBox16 и другие объявлены в Form1.vb, Form1.2.vb и Form1.3.vb;
+    ' Поля Panel1…Panel7, TextBox1…TextBox16 и другие объявлены в Form1.vb, Form1.CreateXml.vb и Form1.Checks.vb;
     ' здесь объявлены только элементы, которых там нет.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()

@@ -75,7 +75,7 @@ Partial Public Class Form1
                                                      "06", "26", "15", "18", "11", "61", "63", _
                                                      "03", "23", "81", "05", "13", "24", "04"}
 
-            'Шаблоны EmailType и PrivatePersonNameType из схемы (Form1.4.vb) для страницы 4
+            'Шаблоны EmailType и PrivatePersonNameType из схемы (Form1.Schema.vb) для страницы 4
             PatternMail = "^[\p{L}\p{Nd}\._:\-]+@[\p{L}\p{Nd}\._:\-]+\.[\p{L}\p{Nd}\._:\-]+$"
             PatternOfficial = "^[а-яА-ЯёЁ\s\.\-']+$"
 
