@@ -180,10 +180,10 @@ Partial Public Class Form1
                 .ShowDialog()
                 If .DialogResult = Windows.Forms.DialogResult.OK Then
                     Dim dat As String = .DateTimePicker1.Value.ToString("dd.MM.yyy")
-                    Dim type As String = .TextBox1.Text
-                    Dim person As String = .TextBox2.Text
-                    Dim comment As String = .TextBox3.Text
-                    Dim row As String() = New String() {dat, type, person, comment}
+                    Dim regnum As String = .TextBox1.Text
+                    Dim certifier As String = .TextBox2.Text
+                    Dim serverID As String = .TextBox3.Text
+                    Dim row As String() = New String() {dat, regnum, certifier, serverID}
                     DataGridView2.Rows.Add(row)
                     ' Always true right after Add; enables editing and deleting once the first
                     ' record exists.
@@ -215,10 +215,10 @@ Partial Public Class Form1
                         .ShowDialog()
                         If .DialogResult = Windows.Forms.DialogResult.OK Then
                             Dim dat As String = .DateTimePicker1.Value.ToString("dd.MM.yyy")
-                            Dim type As String = .TextBox1.Text
-                            Dim person As String = .TextBox2.Text
-                            Dim comment As String = .TextBox3.Text
-                            Dim row As String() = New String() {dat, type, person, comment}
+                            Dim regnum As String = .TextBox1.Text
+                            Dim certifier As String = .TextBox2.Text
+                            Dim serverID As String = .TextBox3.Text
+                            Dim row As String() = New String() {dat, regnum, certifier, serverID}
                             ' Replacing at the same index keeps the record's place in the list.
                             DataGridView2.Rows.Remove(DataGridView2.Rows(index))
                             DataGridView2.Rows.Insert(index, row)
