@@ -83,16 +83,16 @@ Partial Public Class Form1
                 Dim x As Person
                 Dim type As String
                 Dim nametemp As String
-                Dim ok As System.Drawing.Image
-                Dim s As Boolean
+                Dim img As System.Drawing.Image
+                Dim recipient As Boolean
                 ' Recipient index 0 marks the row with the ok image and a True flag; any other
                 ' index gets the none image and False.
                 If Dialog2.ComboBox2.SelectedIndex = 0 Then
-                    ok = My.Resources.ok
-                    s = True
+                    img = My.Resources.ok
+                    recipient = True
                 Else
-                    ok = My.Resources.none
-                    s = False
+                    img = My.Resources.none
+                    recipient = False
                 End If
                 Select Case Dialog2.ComboBox1.SelectedIndex
                     Case 0
@@ -144,7 +144,7 @@ Partial Public Class Form1
 
                 Persons.Item(index) = x
                 type = Dialog2.TextBox1.Text
-                Dim row As Object() = New Object() {ok, type, nametemp, s}
+                Dim row As Object() = New Object() {img, type, nametemp, recipient}
                 ' Remove then insert at the same index keeps the grid row aligned with the Person
                 ' just replaced in Persons.
                 DataGridView1.Rows.Remove(DataGridView1.Rows.Item(index))

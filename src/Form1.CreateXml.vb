@@ -577,14 +577,14 @@ Partial Public Class Form1
             Dialog2.ShowDialog()
             If Dialog2.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim img As Image
-                Dim row1, row2 As String
-                Dim row5 As Boolean
+                Dim nametemp, type As String
+                Dim recipient As Boolean
                 If Dialog2.ComboBox2.SelectedIndex = 0 Then
                     img = My.Resources.ok
-                    row5 = True
+                    recipient = True
                 Else
                     img = My.Resources.none
-                    row5 = False
+                    recipient = False
                 End If
 
                 Select Case Dialog2.ComboBox1.SelectedIndex
@@ -608,7 +608,7 @@ Partial Public Class Form1
                                                      .GenericDescription = Dialog2.TextBox9.Text,
                                                      .DocRecipient = Dialog2.ComboBox2.SelectedIndex
                                                      })
-                        row1 = Dialog2.TextBox2.Text + ", Дата рождения: " + Dialog2.DateTimePicker1.Value.ToString("dd.MM.yyy")
+                        nametemp = Dialog2.TextBox2.Text + ", Дата рождения: " + Dialog2.DateTimePicker1.Value.ToString("dd.MM.yyy")
                     Case 1
 
                         ' Russian and foreign organizations take the same fields. PersonForm alone
@@ -622,7 +622,7 @@ Partial Public Class Form1
                                                      .GenericDescription = Dialog2.TextBox9.Text,
                                                      .DocRecipient = Dialog2.ComboBox2.SelectedIndex
                                                      })
-                        row1 = Dialog2.TextBox5.Text
+                        nametemp = Dialog2.TextBox5.Text
                     Case 2
                         Persons.Add(New Person With {.PersonType = Dialog2.TextBox1.Text,
                                                      .PersonForm = Dialog2.ComboBox1.SelectedIndex,
@@ -633,13 +633,13 @@ Partial Public Class Form1
                                                      .GenericDescription = Dialog2.TextBox9.Text,
                                                      .DocRecipient = Dialog2.ComboBox2.SelectedIndex
                                                      })
-                        row1 = Dialog2.TextBox5.Text
+                        nametemp = Dialog2.TextBox5.Text
                 End Select
-                row2 = Dialog2.TextBox1.Text
+                type = Dialog2.TextBox1.Text
 
                 ' The order must match DataGridView1's columns: image, person type, display name,
                 ' recipient flag. One row is added for each person added to Persons.
-                Dim arr As Object() = {img, row2, row1, row5}
+                Dim arr As Object() = {img, type, nametemp, recipient}
                 DataGridView1.Rows.Add(arr)
 
                 If DataGridView1.Rows.Count = 0 Then
