@@ -135,7 +135,7 @@ Partial Public Class Form1
                         ' PersonDocumentCode must list codes in the same order as that combo box's
                         ' items. An index past the array end throws and reaches the Catch, which
                         ' ends the program.
-                        resultDoc.WriteString(PersonDocumentCode(CInt(.PrivatePersonDocumentCode)))
+                        resultDoc.WriteString(PersonDocumentCode(.PrivatePersonDocumentCode))
                         resultDoc.WriteEndElement()
 
                         resultDoc.WriteStartElement("Name")
